@@ -612,6 +612,10 @@ namespace NortaTor
 			base.ResumeLayout(false);
 		}
 		
+		private void Form1_Load(object sender, EventArgs e)
+		{
+		}
+		
 		private void Button1_Click(object sender, EventArgs e)
 		{
 			Form2 form = new Form2();
