@@ -32,7 +32,7 @@ Partial Public Class Form1
     'Variables to keep track of the current
     'gradient shift currently being used
     Protected intCurrentGradientShift As Integer
-    Protected intGradiantStep As Integer
+    Protected intGradiantStep As Integer = 5
     Dim grBrush As LinearGradientBrush
 #End Region
 
@@ -108,7 +108,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         winBlend = AW_BLEND
         ' winHide, winCenter, winActivate and winSlide are never assigned here, so they add 0 to
         ' the flags.

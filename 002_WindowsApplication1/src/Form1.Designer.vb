@@ -44,6 +44,7 @@ Partial Class Form1
         '
         's
         '
+        Me.s.BackColor = System.Drawing.SystemColors.Window
         Me.s.Cursor = System.Windows.Forms.Cursors.NoMoveVert
         Me.s.Items.AddRange(New Object() {"ADSL", "Anti-Virus Programes", "Application Softwares", "Bit", "BPS", "Broadband", "Byte", "CD ROM", "Client", "CPU", "CRT monitor", "DVD ROM", "E- Commerce", "E- mail", "Firewall", "Floppy Disk", "Format", "GB", "GUI", "Hard Disk", "Hardware", "ICT", "Ink Jet printer", "Input device", "Input/Output device", "Internet", "IT", "KB", "LAN", "Laser printer", "LCD monitor", "Main-Frame Computer", "MB", "Memory", "Minicomputer", "Modem", "Monitor", "OS", "Output device", "Password", "PC", "Plotter", "Printer", "RAM", "Removable Storage Device", "ROM", "Server", "TB", "Telex", "Virus", "WAN", "WWW", "Zip Drive"})
         Me.s.Location = New System.Drawing.Point(8, 48)

@@ -35,7 +35,7 @@ Public Class Form1
     Private ptfGradientStart As System.Drawing.PointF
     Private ptfGradientEnd As System.Drawing.PointF
     Protected intCurrentGradientShift As Integer
-    Protected intGradiantStep As Integer
+    Protected intGradiantStep As Integer = 5
 
     Dim winHide As Integer
     Dim winCenter As Integer
@@ -391,7 +391,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = MouseButtons.Right Then
             g.Show(Me, Cursor.Position)
         End If

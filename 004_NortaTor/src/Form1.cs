@@ -387,6 +387,7 @@ namespace NortaTor
 			this.Label9 = new Label();
 			this.Label10 = new Label();
 			base.SuspendLayout();
+			this.Button1.BackColor = SystemColors.Control;
 			this.Button1.FlatStyle = FlatStyle.System;
 			this.Button1.Font = new Font("Courier New", 12f, FontStyle.Bold, GraphicsUnit.Point, 0);
 			Button button = this.Button1;
@@ -493,6 +494,7 @@ namespace NortaTor
 			this.LinkLabel1.TabStop = true;
 			this.LinkLabel1.Text = "Open Downloaded EXE";
 			this.LinkLabel1.VisitedLinkColor = Color.FromArgb(255, 128, 128);
+			this.Button2.BackColor = SystemColors.Control;
 			this.Button2.FlatStyle = FlatStyle.System;
 			Button button3 = this.Button2;
 			point = new Point(328, 216);
