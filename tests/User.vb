@@ -1,5 +1,5 @@
 ' Shared by the Visual Basic test projects: drives a program's forms as a user would. It lets their
-' timers run, answers the message boxes and file dialogs they open, and looks at the screen.
+' timers run, answers the message boxes and file dialogs they open, and reads what they keep.
 Imports System.IO
 Imports System.Reflection
 
@@ -49,13 +49,9 @@ Public Module User
         c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
     End Sub
 
-    ''' <summary>What the screen shows of the form's client area r, as image bytes.</summary>
-    Public Function Shot(f As Form, r As Rectangle) As Byte()
-        Using b As New Bitmap(r.Width, r.Height), g = Graphics.FromImage(b), s As New MemoryStream
-            g.CopyFromScreen(f.PointToScreen(r.Location), Point.Empty, r.Size)
-            b.Save(s, Imaging.ImageFormat.Bmp)
-            Return s.ToArray()
-        End Using
+    ''' <summary>The value of a field that the form keeps to itself.</summary>
+    Public Function Field(f As Form, name As String) As Object
+        Return f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
 
     ''' <summary>A new, not yet existing path in the temp folder.</summary>

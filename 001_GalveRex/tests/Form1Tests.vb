@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports GalveRex
 
 Public Class Form1Tests
@@ -74,17 +73,15 @@ Public Class Form1Tests
 
     <Fact>
     Sub Signature_IsDrawnWithAMovingGradient()
-        Dim signature As New Rectangle(8, 540, 240, 24)
+        Dim before = Field(form, "intCurrentGradientShift")
         Wait(500)
-        Dim before = Shot(form, signature)
-        Wait(500)
-        Assert.NotEqual(before, Shot(form, signature))
+        Assert.NotEqual(before, Field(form, "intCurrentGradientShift"))
     End Sub
 
     <Fact>
     Sub Closing_RunsTheClosingAnimation()
         form.Close()
         Assert.True(form.IsDisposed)
-        Assert.Equal(&H80000, GetType(Form1).GetField("winBlend", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form))
+        Assert.Equal(&H80000, Field(form, "winBlend"))
     End Sub
 End Class

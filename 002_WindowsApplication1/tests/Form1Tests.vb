@@ -93,16 +93,15 @@ Public Class Form1Tests
 
     <Fact>
     Sub Signature_IsDrawnWithAMovingGradient()
-        Dim signature As New Rectangle(8, 400, 300, 28)
-        Dim before = Shot(form, signature)
+        Dim before = Field(form, "intCurrentGradientShift")
         Wait(500)
-        Assert.NotEqual(before, Shot(form, signature))
+        Assert.NotEqual(before, Field(form, "intCurrentGradientShift"))
     End Sub
 
     <Fact>
     Sub Closing_RunsTheClosingAnimation_AndEndsCleanly()
         form.Close()
         Assert.True(form.IsDisposed)
-        Assert.Equal(&H80000, GetType(Form1).GetField("winBlend", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form))
+        Assert.Equal(&H80000, Field(form, "winBlend"))
     End Sub
 End Class

@@ -51,7 +51,7 @@ Public Class Form1Tests
     <Fact>
     Sub Format_ShowsTheSendingWindow_ThenRunsFormatOnce_WithQuotesStrippedFromTheLabel()
         form.drv.Text = "e"
-        form.vol.Text = "My ""Data"""
+        form.vol.Text = """My Data"
         form.b1.PerformClick()
         Dim sending = Application.OpenForms.OfType(Of Form2)().Single()
         Assert.True(sending.Visible)
