@@ -54,7 +54,9 @@ Partial Public Class Form1
             Exit Sub
         End If
         TextBox1.Text = op.FileName
-        Dim g As New Bitmap(op.FileName)
+        ' Read through memory, so the file is not held open and can be saved over.
+        Dim g As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(op.FileName)))
+        pic.Image?.Dispose()
         pic.Image = g
         ' The save button is enabled only after a picture is loaded, so Button2_Click always finds
         ' pic.Image set.
@@ -86,6 +88,7 @@ Partial Public Class Form1
         sv.Title = op.Title
         sv.Filter = "JPEG Files(*.jpg)|*.jpg"
         If sv.ShowDialog() <> DialogResult.OK Then
+            img.Dispose()
             Exit Sub
         End If
         ' The parameterless EncoderParameters holds one slot, so Param(0) is the only entry.
@@ -94,6 +97,7 @@ Partial Public Class Form1
         ' that takes a Long. A slider value of 80 asks the JPEG encoder for quality 80.
         dg3.Param(0) = New Imaging.EncoderParameter(Encoder.Quality, CType(HScrollBar1.Value, Int64))
         img.Save(sv.FileName, dg2, dg3)
+        img.Dispose()
         MsgBox("Operation Completed!", vbInformation, "TORVOTIA CREATIONS with .NET")
     End Sub
 
@@ -110,8 +114,9 @@ Partial Public Class Form1
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         winBlend = AW_BLEND
-        ' winHide, winCenter, winActivate and winSlide are never assigned here, so they add 0 to
-        ' the flags.
+        ' AnimateWindow fails on a visible window unless AW_HIDE is set.
+        winHide = AW_HIDE
+        ' winCenter, winActivate and winSlide are never assigned here, so they add 0 to the flags.
         AnimateWindow(Me.Handle.ToInt32(), 500, AW_HOR_NEGATIVE Or winHide Or winCenter Or winActivate Or winSlide Or winBlend)
     End Sub
 
@@ -175,6 +180,8 @@ Partial Public Class Form1
         grFlash.DrawString(strGradientText, fntNextFont, grBrush, ptfTextStart)
         'Cleanup
         grFlash.Dispose()
+        fntNextFont.Dispose()
+        grBrush.Dispose()
 
         'Increase counter to next value
         intCurrentGradientShift += intGradiantStep

@@ -35,6 +35,10 @@ Public Class Form1Tests
         Assert.Equal(New Size(160, 120), form.pic.Image.Size)
         Assert.Equal(jpg, form.TextBox1.Text)
         Assert.True(form.Button2.Enabled)
+        ' Browsing again lets go of the picture shown before.
+        Dim first = form.pic.Image
+        Browse()
+        Assert.Throws(Of ArgumentException)(Function() first.Width)
     End Sub
 
     <Fact>
