@@ -54,11 +54,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' winHide, winCenter, winActivate and winSlide are never assigned, so they add 0. The flags
-    ''' come to AW_HOR_NEGATIVE Or AW_BLEND = &amp;H80002.
+    ''' winCenter, winActivate and winSlide are never assigned, so they add 0. The flags come to
+    ''' AW_HOR_NEGATIVE Or AW_HIDE Or AW_BLEND = &amp;H90002; without AW_HIDE, AnimateWindow fails
+    ''' on a visible window.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         winBlend = AW_BLEND
+        winHide = AW_HIDE
         ' dwTime is in milliseconds, so the window animates for half a second while Closing is
         ' being handled.
         Call AnimateWindow(Me.Handle.ToInt32, 500, AW_HOR_NEGATIVE Or winHide Or winCenter Or winActivate Or winSlide Or winBlend)
@@ -186,7 +188,7 @@ Public Class Form1
                 d.Text = "A device which uses to enter commands/information into computer. Ex: Mouse, Trackball, Touch pad, Light pen, Joystick, Modem, Scanner, Digital Cameras, Microphones & Keyboard etc."
             End If
             If TextBox1.Text = "Input/Output device" Or TextBox1.Text = "input/output device" Then
-                TextBox1.Text = "Input/Output Devices"
+                TextBox1.Text = "Input/Output device"
                 d.Text = "This technology works as both an input and as output device. Ex: Touch screen (Hardware) & Speech Recognition program (Softwares) etc."
             End If
             If TextBox1.Text = "Internet" Or TextBox1.Text = "Internet" Or TextBox1.Text = "Intranet" Or TextBox1.Text = "Intrnet" Then
@@ -201,10 +203,8 @@ Public Class Form1
                 TextBox1.Text = "Main-Frame Computer"
                 d.Text = "A high-level computer designed for intensive computational tasks & used by large corporations. They are connected to computers via terminal."
             End If
-            ' The list item "Minicomputer" is rewritten to "Mini Computer", a spelling that is not
-            ' itself in the list.
             If TextBox1.Text = "Minicomputer" Or TextBox1.Text = "mini computer" Or TextBox1.Text = "Mini Computer" Then
-                TextBox1.Text = "Mini Computer"
+                TextBox1.Text = "Minicomputer"
                 d.Text = "A mid-sized which capable of supporting about 4 - 200 users simultaneously."
             End If
             If TextBox1.Text = "Memory" Or TextBox1.Text = "memory" Then
@@ -430,6 +430,8 @@ Public Class Form1
         ' Text drawn through CreateGraphics is not kept by the form. A repaint erases it, and it
         ' reappears only on the next tick.
         g.Dispose()
+        f.Dispose()
+        linearGradientBrush.Dispose()
 
         intCurrentGradientShift += intGradiantStep
         ' The bounce tests for exact equality, so the shift must start on a multiple of 5 and step

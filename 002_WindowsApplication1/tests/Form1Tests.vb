@@ -35,6 +35,9 @@ Public Class Form1Tests
         Assert.Equal("Modem", form.s.SelectedItem)
         Type("Modem")
         Assert.StartsWith("A device that uses for Internet.", form.d.Text)
+        ' A term whose block writes it back in the list's spelling raises no error box.
+        Assert.Empty(Answer(Sub() Type("Minicomputer")))
+        Assert.StartsWith("A mid-sized which", form.d.Text)
     End Sub
 
     <Fact>
@@ -53,7 +56,7 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("IT", "ICT", "known as Information Communication Technology")>
-    <InlineData("Minicomputer", "Mini Computer", "A mid-sized which")>
+    <InlineData("CRT monitor", "Monitor", "The Screen to display")>
     Sub PickingATerm_WhoseBlockRewritesIt_ShowsTheRewrittenTerm(term As String, shown As String, definition As String)
         Pick(term)
         Assert.Equal(shown, form.TextBox1.Text)
