@@ -88,6 +88,7 @@ Public Class Form1
         ' position.
         Dim oldBitMap As Image = New Bitmap(po.Image)
         oldBitMap.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        po.Image.Dispose()
         po.Image = oldBitMap
     End Sub
 

@@ -19,7 +19,10 @@ Public Class Form2
         End If
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        p.Value = 0
+    ''' <summary>
+    ''' Also runs each time the form is shown again, so a reused window fills again from 0.
+    ''' </summary>
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, MyBase.VisibleChanged
+        If Visible Then p.Value = 0
     End Sub
 End Class

@@ -71,9 +71,10 @@ Public Class Form1Tests
     <Fact>
     Sub Picture_TurnsAQuarterTurnEverySecond()
         Dim before = form.po.Image
+        Dim size = before.Size
         Wait(1100)
         Assert.NotSame(before, form.po.Image)
-        Assert.Equal(New Size(before.Height, before.Width), form.po.Image.Size)
+        Assert.Equal(New Size(size.Height, size.Width), form.po.Image.Size)
     End Sub
 
     <Fact>
