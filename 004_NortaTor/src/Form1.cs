@@ -623,14 +623,13 @@ namespace NortaTor
 			Form2 form = new Form2();
 			try
 			{
-				WebClient webClient = new WebClient();
+				using WebClient webClient = new WebClient();
 				webClient.DownloadFile(this.txtURL.Text, this.txtPath.Text);
-				webClient.Dispose();
 				form.Show();
 			}
 			catch (Exception ex)
 			{
-				if (Operators.CompareString(ex.Message.ToString(), "An expection occured during a WebClient request.", TextCompare: false) == 0 || Operators.CompareString(ex.Message.ToString(), "The underlying connection was closed: The remote name could not be resolved.", TextCompare: false) == 0)
+				if (ex is WebException webException && (webException.Status == WebExceptionStatus.UnknownError || webException.Status == WebExceptionStatus.NameResolutionFailure))
 				{
 					Interaction.MsgBox("Errors Occured During Downloading...", MsgBoxStyle.Critical, "::: TORVOTIA ERROR HANDLER :::");
 					Interaction.MsgBox("Please Check your Internet Connection & Based URL is Correct.", MsgBoxStyle.Information, "::: TORVOTIA ERROR HANDLER  -TORVOTIA HELP :::");
@@ -655,7 +654,10 @@ namespace NortaTor
 		private void Button2_Click(object sender, EventArgs e)
 		{
 			this.fb.Filter = "TORVOTIA Excutable Files (*.exe)|*.exe|Show All Files|*.*";
-			this.fb.ShowDialog();
+			if (this.fb.ShowDialog() != DialogResult.OK)
+			{
+				return;
+			}
 			this.txtPath.Text = this.fb.FileName;
 		}
 		
@@ -666,7 +668,7 @@ namespace NortaTor
 				Interaction.MsgBox("Download the File First!", MsgBoxStyle.Critical, "TORVOTIA File Runner");
 				return;
 			}
-			Process process = new Process();
+			using Process process = new Process();
 			process.StartInfo.FileName = this.txtPath.Text;
 			process.StartInfo.WindowStyle = ProcessWindowStyle.Normal;
 			process.StartInfo.UseShellExecute = true;
