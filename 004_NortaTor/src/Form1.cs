@@ -9,7 +9,6 @@ namespace NortaTor
 	using System.Runtime.CompilerServices;
 	using System.Windows.Forms;
 	using Microsoft.VisualBasic;
-	using Microsoft.VisualBasic.CompilerServices;
 	
 	public partial class Form1 : Form
 	{
@@ -85,7 +84,7 @@ namespace NortaTor
 		{
 			if (disposing && this.components != null)
 			{
-				((IDisposable)this.components).Dispose();
+				this.components.Dispose();
 			}
 			base.Dispose(disposing);
 		}
@@ -569,7 +568,7 @@ namespace NortaTor
 		
 		private void txtURL_TextChanged(object sender, EventArgs e)
 		{
-			if (Operators.CompareString(this.txtURL.Text, "", TextCompare: false) == 0 || Operators.CompareString(this.txtURL.Text, "http://www", TextCompare: false) == 0)
+			if (this.txtURL.Text == "" || this.txtURL.Text == "http://www")
 			{
 				this.txtURL.Text = "http://www.";
 			}
@@ -587,7 +586,7 @@ namespace NortaTor
 		
 		private void LinkLabel1_LinkClicked(object sender, LinkLabelLinkClickedEventArgs e)
 		{
-			if (Operators.CompareString(FileSystem.Dir(this.txtPath.Text, FileAttribute.Normal), "", TextCompare: false) == 0)
+			if (FileSystem.Dir(this.txtPath.Text, FileAttribute.Normal) == "")
 			{
 				Interaction.MsgBox("Download the File First!", MsgBoxStyle.Critical, "TORVOTIA File Runner");
 				return;
