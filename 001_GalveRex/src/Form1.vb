@@ -55,9 +55,9 @@ Partial Public Class Form1
         End If
         TextBox1.Text = op.FileName
         ' Read through memory, so the file is not held open and can be saved over.
-        Dim g As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(op.FileName)))
+        Dim picture As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(op.FileName)))
         pic.Image?.Dispose()
-        pic.Image = g
+        pic.Image = picture
         ' The save button is enabled only after a picture is loaded, so Button2_Click always finds
         ' pic.Image set.
         Button2.Enabled = True
@@ -72,17 +72,18 @@ Partial Public Class Form1
             MsgBox("Browse a Path FIRST!", MsgBoxStyle.Critical, "TORVOTIA ERROR HANDLER")
             Exit Sub
         End If
-        Dim dg As ImageCodecInfo()
-        dg = ImageCodecInfo.GetImageEncoders()
-        Dim dg2 As ImageCodecInfo
-        dg2 = Nothing
+        Dim encoders As ImageCodecInfo()
+        encoders = ImageCodecInfo.GetImageEncoders()
+        Dim jpegEncoder As ImageCodecInfo
+        jpegEncoder = Nothing
         Dim img As Bitmap
         img = New Bitmap(pic.Image)
         Dim sv As New SaveFileDialog
-        ' The last encoder whose MIME type is image/jpeg wins. If none matches, dg2 stays Nothing.
-        For Each x As ImageCodecInfo In dg
+        ' The last encoder whose MIME type is image/jpeg wins. If none matches, jpegEncoder stays
+        ' Nothing.
+        For Each x As ImageCodecInfo In encoders
             If x.MimeType = "image/jpeg" Then
-                dg2 = x
+                jpegEncoder = x
             End If
         Next
         sv.Title = op.Title
@@ -92,11 +93,11 @@ Partial Public Class Form1
             Exit Sub
         End If
         ' The parameterless EncoderParameters holds one slot, so Param(0) is the only entry.
-        Dim dg3 As New Imaging.EncoderParameters
-        ' The quality value must be passed as Int64 so it matches the EncoderParameter overload
-        ' that takes a Long. A slider value of 80 asks the JPEG encoder for quality 80.
-        dg3.Param(0) = New Imaging.EncoderParameter(Encoder.Quality, CType(HScrollBar1.Value, Int64))
-        img.Save(sv.FileName, dg2, dg3)
+        Dim qualityParameters As New Imaging.EncoderParameters
+        ' The Integer value takes the EncoderParameter overload for a Long. A slider value of 80
+        ' asks the JPEG encoder for quality 80.
+        qualityParameters.Param(0) = New Imaging.EncoderParameter(Encoder.Quality, HScrollBar1.Value)
+        img.Save(sv.FileName, jpegEncoder, qualityParameters)
         img.Dispose()
         MsgBox("Operation Completed!", vbInformation, "TORVOTIA CREATIONS with .NET")
     End Sub
