@@ -70,17 +70,17 @@ Public Class Form1
         On Error Resume Next  'avoiding to show the errors when user enter uncertain charactor
         If is_textbox1_text_is_autochange = "ok" Then
             If is_text_box_text_change_handling_enable = 0 Then
-                Dim shm As Integer
+                Dim foundIndex As Integer
                 ' FindString does a case-insensitive prefix match that starts just after the
                 ' current selection and wraps round. So with "CD ROM" selected, typing "c" moves
-                ' on to "Client" instead of staying put. It returns -1 when no item starts with
-                ' the text.
-                shm = s.FindString(TextBox1.Text, s.SelectedIndex) 'searching for the items which user typed in the textbox
-                If shm > -1 Then
+                ' on to "Client" instead of staying put. It returns ListBox.NoMatches when no item
+                ' starts with the text.
+                foundIndex = s.FindString(TextBox1.Text, s.SelectedIndex) 'searching for the items which user typed in the textbox
+                If foundIndex <> ListBox.NoMatches Then
                     ' This raises SelectedIndexChanged, but the flag is 0 here, so that handler
                     ' does not write the item back into TextBox1; otherwise each keystroke would
                     ' be overwritten.
-                    s.SelectedIndex = shm 'bold the selected item
+                    s.SelectedIndex = foundIndex 'bold the selected item
                 Else
                     MsgBox("Incorrect Item Searched.", MsgBoxStyle.Critical, "TORVOTIA Text searcher")
                     TextBox1.SelectAll()
