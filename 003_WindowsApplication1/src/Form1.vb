@@ -68,8 +68,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Polls until the confirmation window is hidden, then runs the format once and re-arms the
-    ''' button; the timer stops only after that.
+    ''' Polls until the Sending window (Form2) is hidden, then runs the format once and re-arms
+    ''' the button; the timer stops only after that.
     ''' </summary>
     Private Sub kos_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kos.Tick
         If frm.Visible = False Then
@@ -86,10 +86,10 @@ Public Class Form1
     Private Sub pol_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pol.Tick
         ' Each one-second tick turns a copy a quarter turn; four ticks return it to its original
         ' position.
-        Dim oldBitMap As Image = New Bitmap(po.Image)
-        oldBitMap.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        Dim rotated As Image = New Bitmap(po.Image)
+        rotated.RotateFlip(RotateFlipType.Rotate90FlipNone)
         po.Image.Dispose()
-        po.Image = oldBitMap
+        po.Image = rotated
     End Sub
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
